@@ -262,6 +262,17 @@ Public Class TabPopup
         End Try
     End Sub
 
+    Private Sub TextMaxWidth_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextMaxWidth.KeyUp
+        If e.KeyCode = Keys.Enter Then
+            TextMaxWidth_LostFocus(Nothing, Nothing)
+        End If
+
+        If e.KeyCode = Keys.Escape Then
+            TextMaxWidth.Text = m_Popup.m_popopMaxSize.Width
+            TextMaxWidth.SelectionStart = TextMaxWidth.Text.Length
+        End If
+    End Sub
+
     Private Sub TextMaxWidth_LostFocus(sender As Object, e As EventArgs) Handles TextMaxWidth.LostFocus
         Try
             If m_Popup.m_popopMaxSize.Width = CInt(TextMaxWidth.Text) Then Exit Sub
