@@ -35,7 +35,7 @@ Namespace LMWebCreatorKernelRes11
 
         Public Event SettingChanged()
 
-        Private m_label As New Label With {.AutoSize = True}
+        Private m_label As New Label With {.AutoSize = True, .Top = 3}
         Private WithEvents m_combo As New ComboBox
         Private m_couleur As String = ""
 
@@ -79,7 +79,7 @@ Namespace LMWebCreatorKernelRes11
             End Get
             Set(ByVal value As Integer)
                 m_combo.Left = value
-                OnResize(EventArgs.Empty)
+                FitCombo()
             End Set
         End Property
 
@@ -95,7 +95,11 @@ Namespace LMWebCreatorKernelRes11
 
         Protected Overrides Sub OnResize(ByVal e As EventArgs)
             MyBase.OnResize(e)
-            m_label.Top = 3
+            FitCombo()
+        End Sub
+
+        ' The combo fills the width right of ComboOffsetX.
+        Private Sub FitCombo()
             m_combo.Width = Math.Max(20, Width - m_combo.Left)
         End Sub
 
