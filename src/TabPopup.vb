@@ -304,7 +304,7 @@ Public Class TabPopup
         End Try
     End Sub
 
-    Private Sub UcLibBodyGradientColor1_SettingChanged() Handles UcLibBackgroundColor1.SettingChanged
+    Private Sub UcLibBackgroundColor1_SettingChanged() Handles UcLibBackgroundColor1.SettingChanged
         If Not m_blnInitDone Then Exit Sub
 
         m_kernel.PushUndoModifyObject(m_objwrp, False)
@@ -312,7 +312,7 @@ Public Class TabPopup
         m_kernel.ReflectPropertyChange(m_objwrp.objectname)
     End Sub
 
-    Private Sub UcLibBodyGradientColor2_SettingChanged() Handles UcLibBackgroundColor2.SettingChanged
+    Private Sub UcLibBackgroundColor2_SettingChanged() Handles UcLibBackgroundColor2.SettingChanged
         If Not m_blnInitDone Then Exit Sub
 
         m_kernel.PushUndoModifyObject(m_objwrp, False)
