@@ -24,11 +24,11 @@ Public Class TabPopup
 
         m_objwrp.GetKernel(m_kernel)
 
-        Dim ll As String
-        m_kernel.GetAppliactionLanguage(ll)
+        Dim language As String
+        m_kernel.GetAppliactionLanguage(language)
         ' The application language must have the form "xx-YY", for example "fr-FR", which gives
         ' lang "fr" and slang "FR"; without a hyphen split(1) is out of range.
-        Dim split() As String = ll.Split(New Char() {"-"c})
+        Dim split() As String = language.Split(New Char() {"-"c})
         lang = split(0)
         slang = split(1)
 
